@@ -1,0 +1,6 @@
+void setup() {
+  size(400, 400);
+}
+
+void draw() {
+}
