@@ -77,4 +77,25 @@ Public Class Form1Tests
         Assert.Empty(Directory.GetFileSystemEntries(folder))
         Assert.Null(message)
     End Sub
+
+    <Fact>
+    Sub IntelliJJobWritesTheTenFiles()
+        Dim form As New Form1()
+        Dim folder = NewFolder()
+        Dim message = Click(form.Button2, form.FolderBrowserDialog2, folder, True)
+        Dim project = Path.Combine(folder, "P2DViewerNewProject")
+        For Each name In {"core.jar", "P2DViewer.jar", "P2DViewerNewProject.iml", "test1.java",
+                          ".idea/workspace.xml", ".idea/modules.xml", ".idea/misc.xml", ".idea/.name",
+                          ".idea/.gitignore", ".idea/libraries/P2DViewerNewProject.xml"}
+            Assert.True(File.Exists(Path.Combine(project, name)), name)
+        Next
+        Assert.Equal(Res.core, File.ReadAllBytes(Path.Combine(project, "core.jar")))
+        Assert.Equal(Res.P2DViewer, File.ReadAllBytes(Path.Combine(project, "P2DViewer.jar")))
+        ' Text resources are written with no byte order mark.
+        Assert.Equal(System.Text.Encoding.UTF8.GetBytes(Res.test1), File.ReadAllBytes(Path.Combine(project, "test1.java")))
+        Dim library = File.ReadAllText(Path.Combine(project, ".idea", "libraries", "P2DViewerNewProject.xml"))
+        Assert.Contains("jar://$PROJECT_DIR$/core.jar!/", library)
+        Assert.Contains("jar://$PROJECT_DIR$/P2DViewer.jar!/", library)
+        Assert.Equal("Project Created.", message)
+    End Sub
 End Class
