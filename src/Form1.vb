@@ -54,7 +54,7 @@ Public Class Form1
                 sourceStream.CopyTo(outputStream)
             End Using
 
-            data = My.Resources.P2DViewerNewProject1
+            data = My.Resources.P2DViewerNewProjectModule
             sourceStream = New MemoryStream(data)
             Using outputStream As New FileStream(FolderBrowserDialog2.SelectedPath & "\P2DViewerNewProject\P2DViewerNewProject.iml", FileMode.Create)
                 sourceStream.CopyTo(outputStream)
@@ -86,18 +86,18 @@ Public Class Form1
 
             ' The .name and .gitignore settings come from byte resources, so they are written byte
             ' for byte.
-            data = My.Resources.__
+            data = My.Resources.name
             sourceStream = New MemoryStream(data)
             Using outputStream As New FileStream(FolderBrowserDialog2.SelectedPath & "\P2DViewerNewProject\.idea\.name", FileMode.Create)
                 sourceStream.CopyTo(outputStream)
             End Using
-            data = My.Resources.__1
+            data = My.Resources.gitignore
             sourceStream = New MemoryStream(data)
             Using outputStream As New FileStream(FolderBrowserDialog2.SelectedPath & "\P2DViewerNewProject\.idea\.gitignore", FileMode.Create)
                 sourceStream.CopyTo(outputStream)
             End Using
 
-            dataByte = System.Text.Encoding.UTF8.GetBytes(My.Resources.P2DViewerNewProject2)
+            dataByte = System.Text.Encoding.UTF8.GetBytes(My.Resources.P2DViewerNewProjectLibrary)
             sourceStream = New MemoryStream(dataByte)
             Using outputStream As New FileStream(FolderBrowserDialog2.SelectedPath & "\P2DViewerNewProject\.idea\libraries\P2DViewerNewProject.xml", FileMode.Create)
                 sourceStream.CopyTo(outputStream)

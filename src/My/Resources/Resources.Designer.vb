@@ -45,16 +45,16 @@ Namespace My.Resources
             End Set
         End Property
 
-        Friend ReadOnly Property __() As Byte()
+        Friend ReadOnly Property name() As Byte()
             Get
-                Dim obj As Object = ResourceManager.GetObject("__", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("name", resourceCulture)
                 Return CType(obj, Byte())
             End Get
         End Property
 
-        Friend ReadOnly Property __1() As Byte()
+        Friend ReadOnly Property gitignore() As Byte()
             Get
-                Dim obj As Object = ResourceManager.GetObject("__1", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("gitignore", resourceCulture)
                 Return CType(obj, Byte())
             End Get
         End Property
@@ -92,16 +92,16 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property P2DViewerNewProject1() As Byte()
+        Friend ReadOnly Property P2DViewerNewProjectModule() As Byte()
             Get
-                Dim obj As Object = ResourceManager.GetObject("P2DViewerNewProject1", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("P2DViewerNewProjectModule", resourceCulture)
                 Return CType(obj, Byte())
             End Get
         End Property
 
-        Friend ReadOnly Property P2DViewerNewProject2() As String
+        Friend ReadOnly Property P2DViewerNewProjectLibrary() As String
             Get
-                Return ResourceManager.GetString("P2DViewerNewProject2", resourceCulture)
+                Return ResourceManager.GetString("P2DViewerNewProjectLibrary", resourceCulture)
             End Get
         End Property
 
